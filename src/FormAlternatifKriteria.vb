@@ -33,8 +33,8 @@ Public Class FormAlternatifKriteria
     Private Sub DGV_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellClick
         ' A negative index means the header row was clicked.
         If e.RowIndex < 0 Then Exit Sub
-        cmbAlternatif.SelectedValue = DGV.Rows(e.RowIndex).Cells("id_alternatif").Value.ToString
-        cmbKriteria.SelectedValue = DGV.Rows(e.RowIndex).Cells("id_kriteria").Value.ToString
+        cmbAlternatif.SelectedValue = DGV.Rows(e.RowIndex).Cells("id_alternatif").Value
+        cmbKriteria.SelectedValue = DGV.Rows(e.RowIndex).Cells("id_kriteria").Value
         txtNilai.Text = DGV.Rows(e.RowIndex).Cells("nilai").Value.ToString
     End Sub
 
@@ -107,6 +107,9 @@ Public Class FormAlternatifKriteria
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
+        ' Set twice: on Mono, -1 moves a bound combo whose list is not at its first item back to it.
+        cmbAlternatif.SelectedIndex = -1
+        cmbKriteria.SelectedIndex = -1
         cmbAlternatif.SelectedIndex = -1
         cmbKriteria.SelectedIndex = -1
         txtNilai.Text = ""
