@@ -25,6 +25,7 @@ Public Class FormAlternatifKriteria
         Dim tb As New DataTable
         da.Fill(tb)
         DGV.DataSource = tb
+        cn.Close()
 
         ' Binding a DataSource selects the first item, so selections are cleared afterwards.
         btnClear_Click(Me, e)
@@ -43,14 +44,17 @@ Public Class FormAlternatifKriteria
     End Sub
 
     Private Sub btnInsert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInsert.Click
+        ' Both combo boxes need a selection; after Clear, SelectedValue is Nothing.
+        If cmbAlternatif.SelectedValue Is Nothing Or cmbKriteria.SelectedValue Is Nothing Then
+            MsgBox("Pilih alternatif dan kriteria", MsgBoxStyle.Exclamation, "Peringatan")
+            Exit Sub
+        End If
         Dim cn As New OleDbConnection(strkoneksi)
         cn.Open()
 
         ' OleDb binds parameters by position, not name, so the AddWithValue calls must follow the
         ' order of the ? placeholders.
         Dim cm As New OleDbCommand("INSERT INTO alternatif_kriteria(id_alternatif, id_kriteria, nilai) VALUES(?, ?, ?)", cn)
-        ' Both combo boxes need a selection; after Clear, SelectedValue is Nothing and ToString
-        ' throws.
         cm.Parameters.AddWithValue("?", cmbAlternatif.SelectedValue.ToString)
         cm.Parameters.AddWithValue("?", cmbKriteria.SelectedValue.ToString)
         ' Val reads the leading number with a period as the decimal point, so "7.5x" gives 7.5,
@@ -68,6 +72,10 @@ Public Class FormAlternatifKriteria
     End Sub
 
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
+        If cmbAlternatif.SelectedValue Is Nothing Or cmbKriteria.SelectedValue Is Nothing Or DGV.SelectedRows.Count = 0 Then
+            MsgBox("Pilih baris, alternatif dan kriteria", MsgBoxStyle.Exclamation, "Peringatan")
+            Exit Sub
+        End If
         Dim cn As New OleDbConnection(strkoneksi)
         cn.Open()
 
@@ -90,6 +98,10 @@ Public Class FormAlternatifKriteria
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+        If DGV.SelectedRows.Count = 0 Then
+            MsgBox("Pilih baris yang akan dihapus", MsgBoxStyle.Exclamation, "Peringatan")
+            Exit Sub
+        End If
         Dim cn As New OleDbConnection(strkoneksi)
         cn.Open()
 

@@ -108,12 +108,17 @@ Public Class FormAnalisa
         cmd.Parameters.AddWithValue("@id_alternatif", Val(dt1.Rows(i).Item("id_alternatif").ToString))
         cmd.Parameters.AddWithValue("@id_kriteria", Val(dt2.Rows(j).Item("id_kriteria").ToString))
         Dim dr As OleDbDataReader = cmd.ExecuteReader
-        ' A pair with no row leaves its cell Nothing.
+        ' A pair with no row has no score to rank by, so the load stops there.
         If dr.Read = True Then
           alternatifkriteria(i, j) = dr.Item("nilai") '1 baris
+        Else
+          cn.Close()
+          MsgBox("Nilai " & alternatif(i) & " untuk " & kriteria(j) & " belum diisi", MsgBoxStyle.Exclamation, "Peringatan")
+          Exit Sub
         End If
       Next
     Next
+    cn.Close()
 
     'Mencari bobot bobotkepentingan
     ReDim bobotkepentingan(UBound(kriteria))

@@ -6,6 +6,9 @@ Imports Mono.Data.Sqlite
 
 Public Class OleDbConnection
     Friend ReadOnly Koneksi As SqliteConnection
+    ' The commands and readers made on it: like Jet, Close ends them, and SQLite lets the file go
+    ' only once their statements are gone.
+    Friend ReadOnly Dibuat As New List(Of IDisposable)
 
     Public Sub New(ByVal connectionString As String)
         ' Data Source ends in "\db_wp_vb_net.mdb ": drop the trailing space and use this
@@ -20,16 +23,22 @@ Public Class OleDbConnection
     End Sub
 
     Public Sub Close()
+        For Each dibuka In Enumerable.Reverse(Dibuat)
+            dibuka.Dispose()
+        Next
         Koneksi.Close()
     End Sub
 End Class
 
 Public Class OleDbCommand
     Private ReadOnly perintah As SqliteCommand
+    Private ReadOnly koneksi As OleDbConnection
     Public ReadOnly Parameters As OleDbParameterCollection
 
     Public Sub New(ByVal sql As String, ByVal connection As OleDbConnection)
         perintah = New SqliteCommand(sql, connection.Koneksi)
+        koneksi = connection
+        koneksi.Dibuat.Add(perintah)
         Parameters = New OleDbParameterCollection(perintah)
     End Sub
 
@@ -38,7 +47,9 @@ Public Class OleDbCommand
     End Function
 
     Public Function ExecuteReader() As OleDbDataReader
-        Return New OleDbDataReader(perintah.ExecuteReader())
+        Dim pembaca As SqliteDataReader = perintah.ExecuteReader()
+        koneksi.Dibuat.Add(pembaca)
+        Return New OleDbDataReader(pembaca)
     End Function
 
     Public Sub Dispose()
@@ -83,6 +94,7 @@ Public Class OleDbDataAdapter
 
     Public Sub New(ByVal sql As String, ByVal connection As OleDbConnection)
         adapter = New SqliteDataAdapter(sql, connection.Koneksi)
+        connection.Dibuat.Add(adapter.SelectCommand)
     End Sub
 
     Public Function Fill(ByVal dataTable As DataTable) As Integer

@@ -14,20 +14,9 @@ Public Class FormAlternatifKriteriaTest
         GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.DGV, {New DataGridViewCellEventArgs(0, row)})
     End Sub
 
-    ' Presses a button and returns what the message box said, closing it so that the test goes on.
+    ' Presses a button and returns what the message box said.
     Private Function Press(ByVal button As Button) As String
-        Dim said As String = Nothing
-        Using timer As New Timer With {.Interval = 100}
-            AddHandler timer.Tick, Sub()
-                                       For Each box In Application.OpenForms.OfType(Of Form).Where(Function(f) f.Text = "Sukses").ToList()
-                                           said = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                                           box.Close()
-                                       Next
-                                   End Sub
-            timer.Start()
-            button.PerformClick()
-        End Using
-        Return said
+        Return Said(AddressOf button.PerformClick)
     End Function
 
     Private Function Cell(ByVal row As Integer, ByVal column As String) As String
@@ -42,6 +31,7 @@ Public Class FormAlternatifKriteriaTest
         Assert.Equal(6, form.cmbKriteria.Items.Count)
         Assert.Equal(-1, form.cmbAlternatif.SelectedIndex)
         Assert.Equal(-1, form.cmbKriteria.SelectedIndex)
+        Assert.Equal(0, OpenHandles(file))
     End Sub
 
     <Fact>
@@ -79,12 +69,15 @@ Public Class FormAlternatifKriteriaTest
     End Sub
 
     <Fact>
-    Public Sub ClearEmptiesTheChoicesAndThenInsertThrows()
+    Public Sub WithoutAChoiceTheButtonsAskForOne()
         ClickRow(14)
         form.btnClear.PerformClick()
         Assert.Equal({-1, -1}, {form.cmbAlternatif.SelectedIndex, form.cmbKriteria.SelectedIndex})
         Assert.Equal("", form.txtNilai.Text)
-        Assert.Throws(Of NullReferenceException)(Sub() form.btnInsert.PerformClick())
+        Assert.Equal("Pilih alternatif dan kriteria", Press(form.btnInsert))
+        Assert.Equal("Pilih baris, alternatif dan kriteria", Press(form.btnUpdate))
+        form.DGV.ClearSelection()
+        Assert.Equal("Pilih baris yang akan dihapus", Press(form.btnDelete))
         Assert.Equal("24", Sqlite(file, "SELECT COUNT(*) FROM alternatif_kriteria;"))
     End Sub
 End Class

@@ -8,10 +8,11 @@ Public Class FormAnalisaTest
 
     <Fact>
     Public Sub RanksWhatTheDatabaseHolds()
-        NewDatabase()
+        Dim file = NewDatabase()
         Assert.Equal("Galaxy 0.269003165885028", Ranking()(0))
-        ' A fresh copy: the form leaves its readers, and so a lock on the file, open.
-        Sqlite(NewDatabase(), "UPDATE alternatif_kriteria SET nilai = 1000 WHERE id_alternatif = 4 AND id_kriteria = 1;")
+        Sqlite(file, "UPDATE alternatif_kriteria SET nilai = 1000 WHERE id_alternatif = 4 AND id_kriteria = 1;")
         Assert.Equal({"Lumia", "Galaxy", "BB", "Iphone"}, Ranking().Select(Function(line) line.Split(" "c)(0)))
+        Sqlite(file, "DELETE FROM alternatif_kriteria WHERE id_alternatif = 4 AND id_kriteria = 1;")
+        Assert.Equal("Nilai Lumia untuk Harga belum diisi", Said(Sub() Ranking()))
     End Sub
 End Class
