@@ -71,7 +71,7 @@ Public Class FormAnalisa
     Next
   End Sub
 
-  Private Sub FormSPK_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub FormAnalisa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     'membuat koneksi access ke database
     Dim cn As New OleDbConnection(strkoneksi)
     cn.Open()
