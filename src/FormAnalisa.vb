@@ -151,7 +151,7 @@ Public Class FormAnalisa
       For j = 0 To UBound(kriteria)
         ' S is the product of each score raised to its exponent, so a cost criterion divides by
         ' its score. Example: scores 4 and 2 with exponents 0.5 and -0.5 give 2 / 1.414 = 1.414.
-        nilais(i) = nilais(i) * CDbl(alternatifkriteria(i, j)) ^ CDbl(pangkat(j))
+        nilais(i) = nilais(i) * alternatifkriteria(i, j) ^ pangkat(j)
       Next
       totals = totals + nilais(i)
     Next
