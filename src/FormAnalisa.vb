@@ -212,11 +212,11 @@ Public Class FormAnalisa
     lvHasilAnalisa.Columns.Add("Nilai") 'kolom ketiga
 
     For i = 0 To UBound(hasilranking)
-      Dim b(2) As String
-      b(0) = (i + 1).ToString()
-      b(1) = alternatifranking(i).ToString()
-      b(2) = hasilranking(i).ToString()
-      Me.lvHasilAnalisa.Items.Add(New ListViewItem(b))
+      Dim analisa(2) As String
+      analisa(0) = (i + 1).ToString()
+      analisa(1) = alternatifranking(i).ToString()
+      analisa(2) = hasilranking(i).ToString()
+      Me.lvHasilAnalisa.Items.Add(New ListViewItem(analisa))
     Next
     ' After sorting, index 0 holds the largest V.
     lbHasil.Text = "Alternatif Terbaik = " & alternatifranking(0).ToString() & " dengan Nilai Terbesar = " & hasilranking(0).ToString()
